@@ -39,6 +39,7 @@ Public Class Form1
 
         If ST = True Then
             ST = False
+            Cursor.Clip = Rectangle.Empty
             Button1.Text = "start"
         Else
             ST = True
