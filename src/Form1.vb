@@ -26,10 +26,9 @@ Public Class Form1
     Public Declare Function GetWindowText Lib "user32" Alias "GetWindowTextA" (ByVal hwnd As Long, ByVal lpString As String, ByVal cch As Long) As Long
     Private Declare Auto Function GetWindowText Lib "user32" (ByVal hWnd As Integer, ByVal lpString As Text.StringBuilder, ByVal nMaxCount As Integer) As Integer
     ''' <summary>
-    ''' Aliased to GetWindowRect, so DimRec gets the whole window's bounds in screen coordinates,
-    ''' frame included, not the client area.
+    ''' DimRec gets the whole window's bounds in screen coordinates, frame included, not the client area.
     ''' </summary>
-    Public Declare Function GetClientRect Lib "user32" Alias "GetWindowRect" (ByVal hwnd As Integer, ByRef lpRect As RECT) As Integer
+    Public Declare Function GetWindowRect Lib "user32" (ByVal hwnd As Integer, ByRef lpRect As RECT) As Integer
     Public Declare Function GetAsyncKeyState Lib "user32.dll" (ByVal vKey As Long) As Integer
 
     Public ST As Boolean
@@ -73,7 +72,7 @@ Public Class Form1
                 ' The match is exact and case-sensitive against the entered title.
                 If pBuf.ToString() = TXT_TITLE.Text Then
 
-                    GetClientRect(hWnd, DimRec)
+                    GetWindowRect(hWnd, DimRec)
 
                     ' Fixed insets of 4 on left, right and bottom and 30 on top. A window at
                     ' (100,50)-(900,650) gives a clip at (104,80) sized 792x566.
