@@ -51,7 +51,6 @@ Public Class Form1
 
         Dim hWnd As Integer
         Dim pBuf As New Text.StringBuilder(4096)
-        Dim TitleName As String
         Dim DimRec As RECT
         Dim Left, Top, Width, Hight As Integer
 
@@ -62,8 +61,6 @@ Public Class Form1
             If hWnd = 0 Then
                 Exit Sub
             End If
-
-            TitleName = pBuf.ToString()
 
             ' This binds to the StringBuilder overload. A return of 0, for no title or a failure,
             ' skips this tick.
@@ -81,8 +78,7 @@ Public Class Form1
                     Width = DimRec.Right - DimRec.Left - 8
                     Hight = DimRec.Bottom - DimRec.Top - 34
 
-                    Dim ClipCursor As New Rectangle(Left, Top, Width, Hight)
-                    Cursor.Clip = ClipCursor
+                    Cursor.Clip = New Rectangle(Left, Top, Width, Hight)
 
                 End If
             End If
